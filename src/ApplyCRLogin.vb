@@ -1,0 +1,75 @@
+Imports CrystalDecisions.Shared
+Imports CrystalDecisions.CrystalReports.Engine
+
+
+''' <summary>
+''' Applies one set of logon values to every table of a report and repoints each table at the
+''' configured database.
+''' </summary>
+Public Class ApplyCRLogin
+    Public _dbName As String
+    Public _serverName As String
+    Public _userID As String
+    Public _passWord As String
+
+    Public Sub ApplyInfo(ByRef _oRpt As ReportDocument)
+
+        Dim oTable As CrystalDecisions.CrystalReports.Engine.Table
+        Dim _crTableLogonInfo As TableLogOnInfo
+        Dim _crDatabase As Database
+        Dim _crTables As Tables
+        _crDatabase = _oRpt.Database
+        _crTables = _crDatabase.Tables
+
+        Dim _crConnectionInfo As ConnectionInfo
+        _crConnectionInfo = New ConnectionInfo()
+        _crConnectionInfo.DatabaseName = _dbName
+        _crConnectionInfo.ServerName = _serverName
+        _crConnectionInfo.UserID = _userID
+        _crConnectionInfo.Password = _passWord
+        Dim s1(), s2() As String
+        Dim j As String
+        For Each oTable In _crTables
+            _crTableLogonInfo = oTable.LogOnInfo
+            _crTableLogonInfo.ConnectionInfo = _crConnectionInfo
+            oTable.ApplyLogOnInfo(_crTableLogonInfo)
+            j = oTable.Location
+            ' Location must contain "(" and then ";". The text between the first "(" and the next
+            ' ";" is the object name, e.g. "Proc(name;1)" gives "name". A location with no "("
+            ' makes s1(1) throw.
+            s1 = (j.Split("("))
+            s2 = (s1(1).Split(";"))
+            ' Table logon is applied before Location is rewritten to database.dbo.name.
+            oTable.Location = _dbName + ".dbo." + s2(0)
+        Next
+    End Sub
+
+    Public Function numeprocedura(ByRef _oRpt As ReportDocument) As ArrayList
+        Dim oTable As CrystalDecisions.CrystalReports.Engine.Table
+        Dim _crDatabase As Database
+        Dim _crTables As Tables
+        _crDatabase = _oRpt.Database
+        _crTables = _crDatabase.Tables
+
+        Dim _crConnectionInfo As New ConnectionInfo()
+        Dim s1(), s2() As String
+        Dim j As String
+        Dim list As New ArrayList()
+
+        For Each oTable In _crTables
+
+            j = oTable.Location
+            s1 = (j.Split("("))
+            s2 = (s1(1).Split(";"))
+
+            list.Add(s2(0))
+        Next
+        ' A report with no tables yields Nothing rather than an empty list.
+        If list.Count > 0 Then
+            Return list
+        Else
+            Return Nothing
+        End If
+    End Function
+
+End Class
