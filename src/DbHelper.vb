@@ -304,7 +304,7 @@ Public Class DbHelper
         Return CDate(Format(d1, "dd-MM-yyyy"))
     End Function
     Public Shared Function ParseDateYmd(ByVal d1 As String) As DateTime
-        Return CDate(Format(d1, "yyyy-MM-dd"))
+        Return CDate(Format(CDate(d1), "yyyy-MM-dd"))
     End Function
     Public Shared Function ReplaceEmptyWithWildcard(ByVal x As String) As String
         If (x = "") Then
@@ -332,8 +332,9 @@ Public Class DbHelper
     End Function
 
     Public Shared Function zerounu(ByVal x As Object) As Integer
-        ' Or evaluates every comparison, so non-numeric text such as "abc" throws on x = 0.
-        If (x = "" Or x = 0 Or x = "0") Then
+        ' OrElse stops at the first match, so empty gives 0; other non-numeric text such as "abc"
+        ' throws on x = 0.
+        If (x = "" OrElse x = 0 OrElse x = "0") Then
             Return 0
         Else
             Return 1
