@@ -1,0 +1,106 @@
+Imports System.Data.SqlClient
+Imports System.Web.UI.WebControls
+Imports Xunit
+
+' These run against the SQL Server stand-in that test.sh starts, on tests/data's tables.
+Public Class DbHelperTests
+    Private Shared Function Open() As SqlConnection
+        Dim c As New SqlConnection(DbHelper.s_sql)
+        c.Open()
+        Return c
+    End Function
+
+    <Fact>
+    Public Sub RunsSqlTextOnAConnection()
+        Dim c As SqlConnection = Open()
+        Dim ds As DataSet = DbHelper.scs_set(c, "SELECT cod, denumire FROM societati ORDER BY cod")
+        Assert.Equal({"Alfa SRL", "Beta SA", "O'Brien SRL"}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("denumire")))
+        Assert.Equal(New ArrayList From {"Cluj", "", "Iasi"}, DbHelper.ReadStringColumn(c, "SELECT oras FROM societati ORDER BY cod"))
+        DbHelper.inchide(c)
+        Assert.Null(c)
+    End Sub
+
+    <Fact>
+    Public Sub FindsAProcedureParametersWithTheReturnValueFirst()
+        Dim c As SqlConnection = Open()
+        Dim dt As DataTable = DbHelper.GetProcedureParameters(c, "bonuri_punct")
+        Assert.Equal({"@RETURN_VALUE", "@pct", "@de_la", "@nr_minim"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r(3)))
+        Assert.Equal({4, 1, 1, 1}, dt.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(5))))
+        Assert.Equal({"int", "varchar", "smalldatetime", "int"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r(15)))
+        Assert.Equal(20, CInt(dt.Rows(1)(10)))
+        Assert.Equal(0, DbHelper.GetProcedureParameters(c, "nu_exista").Rows.Count)
+        c.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RunsAProcedureWithInputs()
+        Dim c As SqlConnection = Open()
+        Dim ds As DataSet = DbHelper.ExecuteInputProcedure(c, New ArrayList From {"PV%", #3/2/2020#, 2}, "bonuri_punct")
+        Assert.Equal({2L, 3L}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("nrbon")))
+        Assert.Equal(20.25D, ds.Tables(0).Rows(0)("total"))
+        c.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RunsAProcedureWithInputsAndOutputs()
+        Dim c As SqlConnection = Open()
+        Dim outputs As New ArrayList
+        Dim ds As DataSet = DbHelper.ExecuteInputOutputProcedure(c, New ArrayList From {DBNull.Value, "PV1", DBNull.Value, DBNull.Value}, "total_bonuri", outputs)
+        Assert.Equal({1L, 2L}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("nrbon")))
+        Assert.Equal(2, outputs.Count)
+        Assert.Equal(2, CInt(outputs(0)))
+        Assert.Equal(30.75D, CDec(outputs(1)))
+        c.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ErrorPaths()
+        Dim wrong As New SqlConnectionStringBuilder(DbHelper.s_sql) With {.Password = "gresit"}
+        Assert.Throws(Of SqlException)(Sub() Call New SqlConnection(wrong.ConnectionString).Open())
+        Dim c As SqlConnection = Open()
+        Assert.Equal(0, DbHelper.ExecuteInputProcedure(c, New ArrayList, "nu_exista").Tables.Count)
+        Assert.Throws(Of SqlException)(Function() DbHelper.scs_set(c, "SELECT * FROM nu_exista"))
+        c.Close()
+    End Sub
+End Class
+
+Public Class SqlHelperTests
+    Private Shared Function Helper() As SqlHelper
+        Return New SqlHelper(DbHelper.s_sql)
+    End Function
+
+    <Fact>
+    Public Sub RunsSqlText()
+        Assert.Equal(3, Helper().sqlset("SELECT * FROM societati").Tables(0).Rows.Count)
+        Assert.True(Helper().sqlexe("UPDATE societati SET oras = 'Cluj' WHERE cod = 1"))
+        Assert.Equal(3L, Helper().sqlval("SELECT COUNT(*) FROM societati"))
+        Assert.Equal(New ArrayList From {1, 2, 3}, Helper().sqllist("SELECT cod FROM societati ORDER BY cod"))
+        Assert.Equal(New ArrayList From {2, "Beta SA", DBNull.Value}, Helper().QueryRowValues("SELECT cod, denumire, oras FROM societati WHERE cod = 2", 3))
+        Dim lists As ArrayList = Helper().sqllist_id_values("SELECT cod, denumire FROM societati ORDER BY cod")
+        Assert.Equal(New ArrayList From {1, 2, 3}, lists(0))
+        Assert.Equal(New ArrayList From {"Alfa SRL", "Beta SA", "O'Brien SRL"}, lists(1))
+    End Sub
+
+    <Fact>
+    Public Sub RunsTheCompanyLookup()
+        Dim ds As DataSet = Helper().sqlset(ZoomCallBuilder.GEN_ZoomSocietati(New Hashtable From {{"societatea", "%SRL"}}))
+        Assert.Equal({"Alfa SRL", "O'Brien SRL"}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("denumire")))
+    End Sub
+
+    <Fact>
+    Public Sub ShowsAnSqlErrorOnTheLabel()
+        Dim h As SqlHelper = Helper()
+        h._errorLabel = New Label With {.Visible = False}
+        Dim ds As DataSet = h.sqlset("SELECT * FROM nu_exista")
+        Assert.Equal(0, ds.Tables.Count)
+        Assert.True(h._errorLabel.Visible)
+        Assert.Contains("nu_exista", h._errorLabel.Text)
+        Assert.Contains("SqlException", h._errorLabel.Text)
+    End Sub
+
+    <Fact>
+    Public Sub BadStatementsGiveFalseAndNothing()
+        Assert.False(Helper().sqlexe("UPDATE nu_exista SET a = 1"))
+        Assert.Null(Helper().sqlval("SELECT a FROM nu_exista"))
+    End Sub
+End Class
