@@ -43,8 +43,8 @@ Public Class DbHelper
     End Function
     ''' <summary>
     ''' Returns one row per parameter from the SQL Server system procedure. Callers read column 3 as
-    ''' the name, 5 as the direction code, 7 as precision, 9 as scale or size, 10 as size and 15 as
-    ''' the type name.
+    ''' the name, 5 as the direction code, 10 as size, 12 as precision, 13 as scale and 15 as the
+    ''' type name.
     ''' </summary>
     Public Shared Function GetProcedureParameters(ByVal c As SqlConnection, ByVal nume As String) As DataTable
 
@@ -113,8 +113,8 @@ Public Class DbHelper
                     param.SqlDbType = SqlDbType.DateTime
                 Case "numeric"
                     param.SqlDbType = SqlDbType.Decimal
-                    param.Scale = dt.Rows(i).Item(9)
-                    param.Precision = dt.Rows(i).Item(7)
+                    param.Scale = dt.Rows(i).Item(13)
+                    param.Precision = dt.Rows(i).Item(12)
 
                 Case "char"
                     param.SqlDbType = SqlDbType.Char

@@ -119,7 +119,7 @@ Public Class SqlHelper
             .Prepare()
         End With
         Try
-            table1 = FetchProcedureParams(numeproc)
+            table1 = New SqlHelper(constr) With {._errorLabel = _errorLabel}.FetchProcedureParams(numeproc)
         Catch objex1 As SqlException
             MessageHelper.ShowLabelMessage(objex1.ToString, _errorLabel)
             Return Nothing
@@ -140,8 +140,8 @@ Public Class SqlHelper
                     p.SqlDbType = SqlDbType.DateTime
                 Case "numeric"
                     p.SqlDbType = SqlDbType.Decimal
-                    p.Scale = CByte(table1.Rows(i)(9))
-                    p.Precision = CByte(table1.Rows(i)(7))
+                    p.Scale = CByte(table1.Rows(i)(13))
+                    p.Precision = CByte(table1.Rows(i)(12))
                 Case "char"
                     p.SqlDbType = SqlDbType.Char
                 Case "tinyint"
@@ -331,7 +331,7 @@ Public Class SqlHelper
     Public Function ExecuteProcedureWithInputs(ByVal arriv As ArrayList, ByVal numeproc As String) As DataSet
         Dim table1 As DataTable = New DataTable
         Try
-            table1 = GetProcedureParameters(numeproc)
+            table1 = New SqlHelper(constr) With {._errorLabel = _errorLabel}.GetProcedureParameters(numeproc)
             cmd = New SqlCommand
             EnsureOpen()
             With cmd
@@ -394,14 +394,15 @@ Public Class SqlHelper
         Catch objex1 As SqlException
             Return Nothing
         Finally
-            CloseConnection()
+            ' The inner Finally has already closed it when the procedure ran.
+            If con IsNot Nothing Then CloseConnection()
         End Try
     End Function
 
     Public Function ExecuteProcedureWithOutputs(ByVal arriv As ArrayList, ByVal numeproc As String, ByRef arrov As ArrayList) As DataSet
         Dim table1 As DataTable = New DataTable
         Try
-            table1 = GetProcedureParameters(numeproc)
+            table1 = New SqlHelper(constr) With {._errorLabel = _errorLabel}.GetProcedureParameters(numeproc)
         Catch objex1 As SqlException
         End Try
         cmd = New SqlCommand
