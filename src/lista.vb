@@ -14,7 +14,20 @@ Public Class lista
         Return True
     End Function
 
+    ''' <summary>
+    ''' Runs str on the configured connection: its first column gives the ids, kept as Long, and its
+    ''' second the values, kept as text. x is kept as tip, which Count reads.
+    ''' </summary>
     Sub New(ByVal str As String, ByVal x As Boolean)
+        tip = x
+        tmp = New SqlHelper(DbHelper.s_sql).sqllist_id_values(str)
+        a_index = New ArrayList()
+        a_value = New ArrayList()
+        For i = 0 To tmp(0).Count - 1
+            a_index.Add(CLng(tmp(0)(i)))
+            v = tmp(1)(i).ToString()
+            a_value.Add(v)
+        Next
     End Sub
     Public Function GetValueById(ByVal x As Long) As String
         ' Needs a_index sorted ascending, with a_value holding the matching text at each position.
