@@ -42,6 +42,14 @@ Public Class DbHelperTests
     End Sub
 
     <Fact>
+    Public Sub TakesANumericInputWithItsPrecisionAndScale()
+        Dim c As SqlConnection = Open()
+        Dim ds As DataSet = DbHelper.ExecuteInputProcedure(c, New ArrayList From {"PV%", 10.5D}, "bonuri_peste")
+        Assert.Equal({1L, 2L}, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("nrbon")))
+        c.Close()
+    End Sub
+
+    <Fact>
     Public Sub RunsAProcedureWithInputsAndOutputs()
         Dim c As SqlConnection = Open()
         Dim outputs As New ArrayList
@@ -79,6 +87,33 @@ Public Class SqlHelperTests
         Dim lists As ArrayList = Helper().sqllist_id_values("SELECT cod, denumire FROM societati ORDER BY cod")
         Assert.Equal(New ArrayList From {1, 2, 3}, lists(0))
         Assert.Equal(New ArrayList From {"Alfa SRL", "Beta SA", "O'Brien SRL"}, lists(1))
+    End Sub
+
+    <Fact>
+    Public Sub RunsProceduresFoundByName()
+        Dim rows = Function(ds As DataSet) ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("nrbon"))
+        Assert.Equal({1L, 2L}, rows(Helper().pioset(New ArrayList From {DBNull.Value, "PV%", 10.5D}, "bonuri_peste", New ArrayList)))
+        Dim collected As New ArrayList From {"inainte"}
+        Assert.Equal({2L}, rows(Helper().pioset(New ArrayList From {DBNull.Value, 20D, DBNull.Value, DBNull.Value}, "total_peste", collected)))
+        Assert.Equal(New ArrayList From {"inainte", 1L, 20.25D}, collected)
+        Assert.Equal({1L, 2L}, rows(Helper().ExecuteProcedureWithInputs(New ArrayList From {"PV%", 10.5D}, "bonuri_peste")))
+        Dim outputs As New ArrayList
+        Assert.Equal({1L, 2L}, rows(Helper().ExecuteProcedureWithOutputs(New ArrayList From {DBNull.Value, 10.5D, DBNull.Value, DBNull.Value}, "total_peste", outputs)))
+        Assert.Equal(New ArrayList From {2L, 30.75D}, outputs)
+    End Sub
+
+    <Fact>
+    Public Sub KeepsAnIdValueListFromAQuery()
+        For Each tip As Boolean In {True, False}
+            Dim l As New lista("SELECT cod, denumire FROM societati ORDER BY cod", tip)
+            Assert.Equal("Beta SA", l.GetValueById(2))
+            Assert.Equal("", l.GetValueById(9))
+            Assert.Equal("3", l.GetIdByValue("O'Brien SRL"))
+            Assert.Equal("-1", l.GetIdByValue("Nimeni"))
+            Assert.Equal("1", l.idindex(0))
+            Assert.Equal("Beta SA", l.valindex(1))
+            Assert.Equal(If(tip, 3L, 2L), l.Count())
+        Next
     End Sub
 
     <Fact>

@@ -34,4 +34,14 @@ BEGIN
     SELECT COUNT(*), COALESCE(SUM(total), 0) INTO numar, suma FROM bonuri WHERE pctvanzare = pct;
     SELECT nrbon FROM bonuri WHERE pctvanzare = pct ORDER BY nrbon;
 END //
+CREATE PROCEDURE bonuri_peste(IN pct VARCHAR(20), IN minim DECIMAL(10, 2))
+BEGIN
+    SELECT nrbon, total FROM bonuri WHERE pctvanzare LIKE pct AND total >= minim ORDER BY nrbon;
+END //
+
+CREATE PROCEDURE total_peste(IN minim DECIMAL(10, 2), OUT numar INT, OUT suma DECIMAL(12, 2))
+BEGIN
+    SELECT COUNT(*), COALESCE(SUM(total), 0) INTO numar, suma FROM bonuri WHERE total >= minim;
+    SELECT nrbon FROM bonuri WHERE total >= minim ORDER BY nrbon;
+END //
 DELIMITER ;
