@@ -63,7 +63,9 @@ Public Class DbHelperTests
 
     <Fact>
     Public Sub ErrorPaths()
-        Dim wrong As New SqlConnectionStringBuilder(DbHelper.s_sql) With {.Password = "gresit"}
+        ' Not pooled: a pool that saw a failed login keeps a retry timer, and Mono can hang on such a
+        ' timer when it unloads the test domain.
+        Dim wrong As New SqlConnectionStringBuilder(DbHelper.s_sql) With {.Password = "gresit", .Pooling = False}
         Assert.Throws(Of SqlException)(Sub() Call New SqlConnection(wrong.ConnectionString).Open())
         Dim c As SqlConnection = Open()
         Assert.Equal(0, DbHelper.ExecuteInputProcedure(c, New ArrayList, "nu_exista").Tables.Count)
