@@ -201,6 +201,7 @@ Public Class Session
         End Using
         Dim match = Function(procedureParameter As String) given.Find(Function(p) String.Equals(p.Name.TrimStart("@"c), procedureParameter, StringComparison.OrdinalIgnoreCase))
 
+        Dim outputs As New List(Of Integer)
         Using cmd As New MySqlCommand() With {.Connection = db}
             Dim sets As New StringBuilder, args As New List(Of String)
             For i As Integer = 0 To names.Count - 1
@@ -211,16 +212,13 @@ Public Class Session
                 Else
                     sets.Append("SET @__out" & i & " = " & If(modes(i) = "INOUT", "@p" & i, "NULL") & "; ")
                     args.Add("@__out" & i)
+                    outputs.Add(i)
                 End If
             Next
             cmd.CommandText = sets.ToString() & "CALL `" & name.Replace("`", "``") & "`(" & String.Join(", ", args) & ")"
             Results(cmd, w, TdsWriter.DoneInProc, 0)
         End Using
 
-        Dim outputs As New List(Of Integer)
-        For i As Integer = 0 To names.Count - 1
-            If modes(i) <> "IN" Then outputs.Add(i)
-        Next
         Dim values(names.Count - 1) As Object
         If outputs.Count > 0 Then
             Using cmd As New MySqlCommand("SELECT " & String.Join(", ", outputs.Select(Function(i) "@__out" & i)), db)
