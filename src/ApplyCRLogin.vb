@@ -34,11 +34,10 @@ Public Class ApplyCRLogin
             _crTableLogonInfo.ConnectionInfo = _crConnectionInfo
             oTable.ApplyLogOnInfo(_crTableLogonInfo)
             j = oTable.Location
-            ' Location must contain "(" and then ";". The text between the first "(" and the next
-            ' ";" is the object name, e.g. "Proc(name;1)" gives "name". A location with no "("
-            ' makes s1(1) throw.
+            ' The text after the last "(" (the whole location when it has none) up to the next ";"
+            ' is the object name, e.g. "Proc(name;1)" gives "name" and "name" gives "name".
             s1 = (j.Split("("))
-            s2 = (s1(1).Split(";"))
+            s2 = (s1(s1.Length - 1).Split(";"))
             ' Table logon is applied before Location is rewritten to database.dbo.name.
             oTable.Location = _dbName + ".dbo." + s2(0)
         Next
@@ -60,7 +59,7 @@ Public Class ApplyCRLogin
 
             j = oTable.Location
             s1 = (j.Split("("))
-            s2 = (s1(1).Split(";"))
+            s2 = (s1(s1.Length - 1).Split(";"))
 
             list.Add(s2(0))
         Next

@@ -32,7 +32,10 @@ Public Class ApplyCRLoginTests
     Public Sub NoTablesOrNoParenthesis()
         Dim login As New ApplyCRLogin With {._dbName = "apptest"}
         Assert.Null(login.numeprocedura(Report()))
-        Assert.Throws(Of IndexOutOfRangeException)(Sub() login.ApplyInfo(Report("front_bonuri")))
+        Dim r As ReportDocument = Report("front_bonuri", "Proc(crm_rapoarte;1)")
+        login.ApplyInfo(r)
+        Assert.Equal({"apptest.dbo.front_bonuri", "apptest.dbo.crm_rapoarte"}, r.Database.Tables.Select(Function(t) t.Location))
+        Assert.Equal(New Object() {"front_bonuri"}, login.numeprocedura(Report("front_bonuri")).ToArray())
     End Sub
 End Class
 
