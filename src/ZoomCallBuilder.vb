@@ -28,14 +28,16 @@ Public Class ZoomCallBuilder
         If Not t.ContainsKey("leguser") Then
             t.Add("leguser", 1)
         End If
-        str = " exec GEN_ZoomSocietati " & QuoteSqlValue(t("denumireuser")) & _
+        Dim s As String = " exec GEN_ZoomSocietati " & QuoteSqlValue(t("denumireuser")) & _
         QuoteSqlValue(t("usetatafiu")) & _
          QuoteSqlValue(t("societatea")) & _
          QuoteSqlValue(t("numecamp")) & _
          QuoteSqlValue(t("valoarecamp")) & _
          QuoteStringValue(t("leguser"))
+        ' Each call returns its own text; the shared field only keeps the last one built.
+        str = s
         t = Nothing
-        Return str
+        Return s
 
     End Function
 

@@ -17,6 +17,19 @@ Public Class ZoomCallBuilderTests
         Assert.Equal(5, ZoomCallBuilder.QuoteStringValue(5))
         Assert.Equal("5,", ZoomCallBuilder.QuoteSqlValue(5))
     End Sub
+
+    <Fact>
+    Public Sub EachCallerGetsItsOwnCall()
+        Dim build = Function(societatea As String) As Boolean
+                        For i As Integer = 1 To 20000
+                            If Not ZoomCallBuilder.GEN_ZoomSocietati(New Hashtable From {{"societatea", societatea}}).Contains(societatea) Then Return False
+                        Next
+                        Return True
+                    End Function
+        Dim other As Tasks.Task(Of Boolean) = Tasks.Task.Run(Function() build("B"))
+        Assert.True(build("A"))
+        Assert.True(other.Result)
+    End Sub
 End Class
 
 Public Class LookupTableTests
