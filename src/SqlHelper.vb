@@ -30,6 +30,11 @@ Public Class SqlHelper
 
     Public Sub EnsureOpen()
 
+        ' CloseConnection leaves no connection, so a later call on this helper makes a new one.
+        If con Is Nothing Then
+            con = New SqlConnection(constr)
+            adp = New SqlDataAdapter
+        End If
         If con.State = ConnectionState.Open Then Exit Sub
         Try
             con.Open()
@@ -185,7 +190,7 @@ Public Class SqlHelper
                 .SelectCommand = cmd
                 .Fill(DataSet1)
             End With
-            If arrov.Count > 0 Then
+            If arrov IsNot Nothing Then
                 For Each po In adp.SelectCommand.Parameters
                     If po.Direction = ParameterDirection.Output Or po.Direction = ParameterDirection.InputOutput Then
                         arrov.Add(po.Value)
@@ -278,7 +283,7 @@ Public Class SqlHelper
             For i As Integer = 0 To n - 1
                 Try
                     ar.Add(r(i))
-                Catch sx As SqlException
+                Catch sx As Exception
                 End Try
             Next
             Return ar
@@ -483,6 +488,7 @@ Public Class SqlHelper
         Next
 
         cmd.Dispose()
+        CloseConnection()
         table1 = Nothing
         Return ds
     End Function

@@ -81,12 +81,15 @@ Public Class SqlHelperTests
 
     <Fact>
     Public Sub RunsSqlText()
-        Assert.Equal(3, Helper().sqlset("SELECT * FROM societati").Tables(0).Rows.Count)
-        Assert.True(Helper().sqlexe("UPDATE societati SET oras = 'Cluj' WHERE cod = 1"))
-        Assert.Equal(3L, Helper().sqlval("SELECT COUNT(*) FROM societati"))
-        Assert.Equal(New ArrayList From {1, 2, 3}, Helper().sqllist("SELECT cod FROM societati ORDER BY cod"))
-        Assert.Equal(New ArrayList From {2, "Beta SA", DBNull.Value}, Helper().QueryRowValues("SELECT cod, denumire, oras FROM societati WHERE cod = 2", 3))
-        Dim lists As ArrayList = Helper().sqllist_id_values("SELECT cod, denumire FROM societati ORDER BY cod")
+        Dim h As SqlHelper = Helper()
+        Assert.Equal(3, h.sqlset("SELECT * FROM societati").Tables(0).Rows.Count)
+        Assert.True(h.sqlexe("UPDATE societati SET oras = 'Cluj' WHERE cod = 1"))
+        Assert.Equal(3L, h.sqlval("SELECT COUNT(*) FROM societati"))
+        Assert.Equal(New ArrayList From {1, 2, 3}, h.sqllist("SELECT cod FROM societati ORDER BY cod"))
+        Assert.Equal(New ArrayList From {2, "Beta SA", DBNull.Value}, h.QueryRowValues("SELECT cod, denumire, oras FROM societati WHERE cod = 2", 3))
+        Assert.Equal(New ArrayList From {2}, h.QueryRowValues("SELECT cod FROM societati WHERE cod = 2", 2))
+        Assert.Equal(New ArrayList, h.QueryRowValues("SELECT cod FROM societati WHERE cod = 9", 1))
+        Dim lists As ArrayList = h.sqllist_id_values("SELECT cod, denumire FROM societati ORDER BY cod")
         Assert.Equal(New ArrayList From {1, 2, 3}, lists(0))
         Assert.Equal(New ArrayList From {"Alfa SRL", "Beta SA", "O'Brien SRL"}, lists(1))
     End Sub
@@ -95,13 +98,18 @@ Public Class SqlHelperTests
     Public Sub RunsProceduresFoundByName()
         Dim rows = Function(ds As DataSet) ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("nrbon"))
         Assert.Equal({1L, 2L}, rows(Helper().pioset(New ArrayList From {DBNull.Value, "PV%", 10.5D}, "bonuri_peste", New ArrayList)))
-        Dim collected As New ArrayList From {"inainte"}
+        Dim collected As New ArrayList
         Assert.Equal({2L}, rows(Helper().pioset(New ArrayList From {DBNull.Value, 20D, DBNull.Value, DBNull.Value}, "total_peste", collected)))
-        Assert.Equal(New ArrayList From {"inainte", 1L, 20.25D}, collected)
+        Assert.Equal(New ArrayList From {1L, 20.25D}, collected)
         Assert.Equal({1L, 2L}, rows(Helper().ExecuteProcedureWithInputs(New ArrayList From {"PV%", 10.5D}, "bonuri_peste")))
         Dim outputs As New ArrayList
         Assert.Equal({1L, 2L}, rows(Helper().ExecuteProcedureWithOutputs(New ArrayList From {DBNull.Value, 10.5D, DBNull.Value, DBNull.Value}, "total_peste", outputs)))
         Assert.Equal(New ArrayList From {2L, 30.75D}, outputs)
+        ' With one connection in the pool, a second call waits for the first call's connection.
+        Dim one As String = DbHelper.s_sql & ";Max Pool Size=1"
+        For Each minim As Decimal In {10.5D, 20D}
+            Assert.Equal(1, New SqlHelper(one).ExecuteProcedureWithOutputs(New ArrayList From {DBNull.Value, minim, DBNull.Value, DBNull.Value}, "total_peste", New ArrayList).Tables.Count)
+        Next
     End Sub
 
     <Fact>
