@@ -62,8 +62,8 @@ Public Class DbHelper
         Try
             da.Fill(ds)
         Catch ex As SqlException
-            ' After a failed Fill the DataSet has no tables, so Tables(0) below throws.
-            MsgBox(ex.ToString())
+            ' The lookup's error reaches the caller.
+            Throw
         End Try
         Dim dt As New DataTable
         dt = ds.Tables(0)
@@ -82,13 +82,12 @@ Public Class DbHelper
         cmd.CommandTimeout = 10000
         Dim param As SqlClient.SqlParameter
         Dim dt As New DataTable
-        ' A failed lookup is ignored. dt stays an empty table, no parameters are added and the
-        ' procedure runs without arguments.
+        ' A failed lookup reaches the caller.
         Try
             dt = GetProcedureParameters(c, numeproc)
 
         Catch ex As Exception
-
+            Throw
         End Try
 
         Dim n As Integer
@@ -136,12 +135,12 @@ Public Class DbHelper
 
         da = New SqlDataAdapter(cmd)
         Dim ds As New DataSet(cmd.CommandText)
-        ' Errors are ignored here. The caller then gets a DataSet with no tables.
+        ' An SQL error reaches the caller.
         Try
             da.Fill(ds)
 
         Catch ex As SqlException
-
+            Throw
         End Try
 
 
@@ -167,7 +166,7 @@ Public Class DbHelper
             dt = GetProcedureParameters(c, numeproc)
 
         Catch ex As Exception
-
+            Throw
         End Try
 
         Dim nrp, i As Integer
@@ -195,14 +194,12 @@ Public Class DbHelper
                 Case "smalldatetime"
                     param.SqlDbType = SqlDbType.DateTime
                 Case "numeric"
-                    ' Here numeric maps to Real and column 9 goes to Size, which column 10 may
-                    ' overwrite below.
-                    param.SqlDbType = SqlDbType.Real
-                    If Not IsDBNull(dt.Rows(i).Item(7)) Then
-                        param.Precision = dt.Rows(i).Item(7)
+                    param.SqlDbType = SqlDbType.Decimal
+                    If Not IsDBNull(dt.Rows(i).Item(12)) Then
+                        param.Precision = dt.Rows(i).Item(12)
                     End If
-                    If Not IsDBNull(dt.Rows(i).Item(9)) Then
-                        param.Size = dt.Rows(i).Item(9)
+                    If Not IsDBNull(dt.Rows(i).Item(13)) Then
+                        param.Scale = dt.Rows(i).Item(13)
                     End If
                 Case "char"
                     param.SqlDbType = SqlDbType.Char
@@ -251,7 +248,7 @@ Public Class DbHelper
             da.Fill(ds)
 
         Catch ex As SqlException
-            MsgBox(ex.ToString())
+            Throw
         End Try
         Dim param2 As SqlClient.SqlParameter
         ' Only Output and InputOutput values are collected, in the order the parameters were

@@ -58,6 +58,9 @@ Public Class DbHelperTests
         Assert.Equal(2, outputs.Count)
         Assert.Equal(2, CInt(outputs(0)))
         Assert.Equal(30.75D, CDec(outputs(1)))
+        outputs.Clear()
+        DbHelper.ExecuteInputOutputProcedure(c, New ArrayList From {DBNull.Value, 1234567.89D, DBNull.Value}, "suma_exacta", outputs)
+        Assert.Equal(1234567.89D, CDec(outputs(0)))
         c.Close()
     End Sub
 
@@ -68,7 +71,9 @@ Public Class DbHelperTests
         Dim wrong As New SqlConnectionStringBuilder(DbHelper.s_sql) With {.Password = "gresit", .Pooling = False}
         Assert.Throws(Of SqlException)(Sub() Call New SqlConnection(wrong.ConnectionString).Open())
         Dim c As SqlConnection = Open()
-        Assert.Equal(0, DbHelper.ExecuteInputProcedure(c, New ArrayList, "nu_exista").Tables.Count)
+        Assert.Throws(Of SqlException)(Function() DbHelper.ExecuteInputProcedure(c, New ArrayList, "nu_exista"))
+        ' A box that the call opens is closed, so that the call comes back.
+        Assert.Throws(Of SqlException)(Function() Boxes.Answer(Windows.Forms.DialogResult.OK, Function() DbHelper.ExecuteInputOutputProcedure(c, New ArrayList, "nu_exista", New ArrayList), Nothing))
         Assert.Throws(Of SqlException)(Function() DbHelper.scs_set(c, "SELECT * FROM nu_exista"))
         c.Close()
     End Sub

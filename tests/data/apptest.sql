@@ -44,4 +44,9 @@ BEGIN
     SELECT COUNT(*), COALESCE(SUM(total), 0) INTO numar, suma FROM bonuri WHERE total >= minim;
     SELECT nrbon FROM bonuri WHERE total >= minim ORDER BY nrbon;
 END //
+
+CREATE PROCEDURE suma_exacta(IN suma DECIMAL(12, 2), OUT inapoi DECIMAL(12, 2))
+BEGIN
+    SET inapoi = suma;
+END //
 DELIMITER ;
