@@ -285,20 +285,22 @@ Public Class DbHelper
     Public Shared Function ReadStringColumn(ByVal dbcon As SqlConnection, ByVal x As String) As ArrayList
         Dim cmd As New SqlClient.SqlCommand(x, dbcon)
         Dim dr As SqlDataReader
-        ' The connection must already be open. If a read fails, the reader is left open.
+        ' The connection must already be open. The reader is closed even when a read fails.
         dr = cmd.ExecuteReader()
         Dim al As New ArrayList
-        While dr.Read()
-            ' Only the first column is kept; DBNull becomes "".
-            al.Add(dr(0).ToString())
-        End While
-        dr.Close()
+        Try
+            While dr.Read()
+                ' Only the first column is kept; DBNull becomes "".
+                al.Add(dr(0).ToString())
+            End While
+        Finally
+            dr.Close()
+        End Try
         Return al
     End Function
     Public Shared Function FormatDateDmy(ByVal d1 As DateTime) As DateTime
-        ' Round-trips through text parsed with the current culture. Under a month-first culture, a
-        ' day of 12 or less swaps with the month.
-        Return CDate(Format(d1, "dd-MM-yyyy"))
+        ' Round-trips through text read back in the same day-month-year order, whatever the culture.
+        Return Date.ParseExact(Format(d1, "dd-MM-yyyy"), "dd-MM-yyyy", System.Globalization.CultureInfo.InvariantCulture)
     End Function
     Public Shared Function ParseDateYmd(ByVal d1 As String) As DateTime
         Return CDate(Format(CDate(d1), "yyyy-MM-dd"))
@@ -329,9 +331,9 @@ Public Class DbHelper
     End Function
 
     Public Shared Function zerounu(ByVal x As Object) As Integer
-        ' OrElse stops at the first match, so empty gives 0; other non-numeric text such as "abc"
-        ' throws on x = 0.
-        If (x = "" OrElse x = 0 OrElse x = "0") Then
+        ' Empty (or Nothing) and any numeric zero give 0; numbers and other text give 1. Only numeric
+        ' values are compared with 0, so text such as "abc" does not throw.
+        If (CStr(x) = "" OrElse (IsNumeric(x) AndAlso x = 0)) Then
             Return 0
         Else
             Return 1
@@ -339,7 +341,8 @@ Public Class DbHelper
     End Function
 
     Public Shared Function zerounu_invers(ByVal x As Object) As Integer
-        If (x = 0 Or x = "0") Then
+        ' The inverse of zerounu: empty (or Nothing) and any numeric zero give 1.
+        If (CStr(x) = "" OrElse (IsNumeric(x) AndAlso x = 0)) Then
             Return 1
         Else
             Return 0

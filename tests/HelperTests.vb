@@ -115,10 +115,13 @@ Public Class ConverterTests
         Assert.Equal(0, DbHelper.zerounu(""))
         Assert.Equal(0, DbHelper.zerounu("0"))
         Assert.Equal(1, DbHelper.zerounu("5"))
-        Assert.Throws(Of InvalidCastException)(Function() DbHelper.zerounu("abc"))
+        Assert.Equal(1, DbHelper.zerounu("abc"))
+        Assert.Equal(0, DbHelper.zerounu(0))
+        Assert.Equal(1, DbHelper.zerounu(5))
         Assert.Equal(1, DbHelper.zerounu_invers(0))
         Assert.Equal(1, DbHelper.zerounu_invers("0"))
         Assert.Equal(0, DbHelper.zerounu_invers(3))
+        Assert.Equal(1, DbHelper.zerounu_invers(""))
         Assert.Equal("aăîșț", DbHelper.encodare_utf8("aăîșț"))
         Assert.Equal(ChrW(&HFFFD), DbHelper.encodare_utf8(ChrW(&HD800)))
     End Sub
@@ -144,7 +147,7 @@ Public Class ConverterTests
             Assert.Equal(New DateTime(2020, 3, 25), DbHelper.FormatDateDmy(New DateTime(2020, 3, 25, 14, 30, 0)))
             Assert.Equal(New DateTime(2020, 3, 5), DbHelper.FormatDateDmy(New DateTime(2020, 3, 5)))
             Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
-            Assert.Equal(New DateTime(2020, 5, 3), DbHelper.FormatDateDmy(New DateTime(2020, 3, 5)))
+            Assert.Equal(New DateTime(2020, 3, 5), DbHelper.FormatDateDmy(New DateTime(2020, 3, 5)))
             Assert.Equal(New DateTime(2020, 3, 5), DbHelper.ParseDateYmd("2020-03-05"))
         Finally
             Thread.CurrentThread.CurrentCulture = culture
