@@ -342,7 +342,7 @@ Public Class DbHelper
 
     Public Shared Function zerounu_invers(ByVal x As Object) As Integer
         ' The inverse of zerounu: empty (or Nothing) and any numeric zero give 1.
-        If (CStr(x) = "" OrElse (IsNumeric(x) AndAlso x = 0)) Then
+        If (zerounu(x) = 0) Then
             Return 1
         Else
             Return 0
