@@ -59,15 +59,8 @@ Public Class DbHelper
         param.Value = nume
         da = New SqlDataAdapter(cmd)
         Dim ds As New DataSet(cmd.CommandText)
-        Try
-            da.Fill(ds)
-        Catch ex As SqlException
-            ' The lookup's error reaches the caller.
-            Throw
-        End Try
-        Dim dt As New DataTable
-        dt = ds.Tables(0)
-        Return dt
+        da.Fill(ds)
+        Return ds.Tables(0)
     End Function
     Public Shared Function ExecuteInputProcedure(ByVal c As SqlConnection, ByVal arriv As ArrayList, ByVal numeproc As String) As DataSet
         Dim da As SqlDataAdapter
@@ -81,14 +74,7 @@ Public Class DbHelper
         ' Timeout is in seconds.
         cmd.CommandTimeout = 10000
         Dim param As SqlClient.SqlParameter
-        Dim dt As New DataTable
-        ' A failed lookup reaches the caller.
-        Try
-            dt = GetProcedureParameters(c, numeproc)
-
-        Catch ex As Exception
-            Throw
-        End Try
+        Dim dt As DataTable = GetProcedureParameters(c, numeproc)
 
         Dim n As Integer
         n = dt.Rows.Count
@@ -135,14 +121,7 @@ Public Class DbHelper
 
         da = New SqlDataAdapter(cmd)
         Dim ds As New DataSet(cmd.CommandText)
-        ' An SQL error reaches the caller.
-        Try
-            da.Fill(ds)
-
-        Catch ex As SqlException
-            Throw
-        End Try
-
+        da.Fill(ds)
 
         Return ds
     End Function
@@ -161,13 +140,7 @@ Public Class DbHelper
         cmd.ResetCommandTimeout()
         cmd.CommandTimeout = 10000
         cmd.Prepare()
-        Dim dt As New DataTable
-        Try
-            dt = GetProcedureParameters(c, numeproc)
-
-        Catch ex As Exception
-            Throw
-        End Try
+        Dim dt As DataTable = GetProcedureParameters(c, numeproc)
 
         Dim nrp, i As Integer
 
@@ -244,12 +217,7 @@ Public Class DbHelper
         Next
         da = New SqlDataAdapter(cmd)
         Dim ds As New DataSet(cmd.CommandText)
-        Try
-            da.Fill(ds)
-
-        Catch ex As SqlException
-            Throw
-        End Try
+        da.Fill(ds)
         Dim param2 As SqlClient.SqlParameter
         ' Only Output and InputOutput values are collected, in the order the parameters were
         ' added. The return value is not collected.
