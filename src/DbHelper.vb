@@ -366,8 +366,7 @@ Public Class DbHelper
     Public Shared Function nint2(ByVal x As String) As Integer
         Dim b As Decimal
         If (x = "") Then
-            ' This is Int32.MaxValue.
-            b = 2147483647
+            b = Integer.MaxValue
         Else
             b = CInt(x)
         End If
@@ -375,8 +374,7 @@ Public Class DbHelper
     End Function
     Public Shared Function nint3(ByVal x As String) As Decimal
         If (x = "") Then
-            ' This is Int64.MaxValue, returned as Decimal.
-            Return 9223372036854775807
+            Return Long.MaxValue
         Else
             Return x
         End If
