@@ -11,7 +11,6 @@ Public Class SqlHelper
     Dim r As SqlDataReader
     Dim p As SqlParameter
     Dim po As SqlParameter
-    Dim stateinfo As Object
     Dim constr As String
     Public _errorLabel As System.Web.UI.WebControls.Label
 
@@ -328,9 +327,7 @@ Public Class SqlHelper
     End Function
 
     Public Function GetProcedureParameters(ByVal nume As String) As DataTable
-        Dim table1 As DataTable
-        table1 = FetchProcedureParams(nume)
-        Return table1
+        Return FetchProcedureParams(nume)
     End Function
 
     Public Function ExecuteProcedureWithInputs(ByVal arriv As ArrayList, ByVal numeproc As String) As DataSet
