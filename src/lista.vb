@@ -8,7 +8,6 @@ Public Class lista
     Private v As String
     Private tip As Boolean
     Public Function SetIndexes(ByVal x As ArrayList) As Boolean
-        a_index = New ArrayList()
         ' Stores the caller's list itself, not a copy.
         a_index = x
         Return True
