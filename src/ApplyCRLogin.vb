@@ -28,15 +28,15 @@ Public Class ApplyCRLogin
         _crConnectionInfo.UserID = _userID
         _crConnectionInfo.Password = _passWord
         Dim s1(), s2() As String
-        Dim j As String
+        Dim location As String
         For Each oTable In _crTables
             _crTableLogonInfo = oTable.LogOnInfo
             _crTableLogonInfo.ConnectionInfo = _crConnectionInfo
             oTable.ApplyLogOnInfo(_crTableLogonInfo)
-            j = oTable.Location
+            location = oTable.Location
             ' The text after the last "(" (the whole location when it has none) up to the next ";"
             ' is the object name, e.g. "Proc(name;1)" gives "name" and "name" gives "name".
-            s1 = (j.Split("("))
+            s1 = (location.Split("("))
             s2 = (s1(s1.Length - 1).Split(";"))
             ' Table logon is applied before Location is rewritten to database.dbo.name.
             oTable.Location = _dbName + ".dbo." + s2(0)
@@ -50,15 +50,14 @@ Public Class ApplyCRLogin
         _crDatabase = _oRpt.Database
         _crTables = _crDatabase.Tables
 
-        Dim _crConnectionInfo As New ConnectionInfo()
         Dim s1(), s2() As String
-        Dim j As String
+        Dim location As String
         Dim list As New ArrayList()
 
         For Each oTable In _crTables
 
-            j = oTable.Location
-            s1 = (j.Split("("))
+            location = oTable.Location
+            s1 = (location.Split("("))
             s2 = (s1(s1.Length - 1).Split(";"))
 
             list.Add(s2(0))
