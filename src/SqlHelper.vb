@@ -333,7 +333,7 @@ Public Class SqlHelper
     Public Function ExecuteProcedureWithInputs(ByVal arriv As ArrayList, ByVal numeproc As String) As DataSet
         Dim table1 As DataTable = New DataTable
         Try
-            table1 = New SqlHelper(constr) With {._errorLabel = _errorLabel}.GetProcedureParameters(numeproc)
+            table1 = GetProcedureParameters(numeproc)
             cmd = New SqlCommand
             EnsureOpen()
             With cmd
@@ -404,7 +404,7 @@ Public Class SqlHelper
     Public Function ExecuteProcedureWithOutputs(ByVal arriv As ArrayList, ByVal numeproc As String, ByRef arrov As ArrayList) As DataSet
         Dim table1 As DataTable = New DataTable
         Try
-            table1 = New SqlHelper(constr) With {._errorLabel = _errorLabel}.GetProcedureParameters(numeproc)
+            table1 = GetProcedureParameters(numeproc)
         Catch objex1 As SqlException
         End Try
         cmd = New SqlCommand
